@@ -1,0 +1,10 @@
+Public Class frmSupported
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
+        Me.Close()
+    End Sub
+End Class
