@@ -10,7 +10,7 @@ Public Class frmNews
             If File.Exists("news.dat") Then
                 rtbNews.LoadFile("news.dat", RichTextBoxStreamType.PlainText)
                 File.Delete("news.dat")
-                WriteLog(Time() & " - Removed old news file..")
+                WriteLog(Time & " - Removed old news file..")
                 Exit Sub
             Else
                 If IsConnectionAvailable() = True Then
@@ -18,7 +18,7 @@ Public Class frmNews
                     ' The relative path puts the file in the current working directory. It is
                     ' deleted once loaded.
                     wcNews.DownloadFile("http://homepages.example/~podfan/ipod/news.txt", "news.dat")
-                    WriteLog(Time() & " - Downloaded latest news.")
+                    WriteLog(Time & " - Downloaded latest news.")
                 Else
                     MsgBox("Please connect to the internet before trying to update!", MsgBoxStyle.Information, "Not Connected!")
                     Exit Sub
@@ -27,14 +27,14 @@ Public Class frmNews
             rtbNews.LoadFile("news.dat", RichTextBoxStreamType.PlainText)
             File.Delete("news.dat")
             Me.Status.Text = "Status: Got Latest News."
-            WriteLog(Time() & " - Retrieved latest news.")
+            WriteLog(Time & " - Retrieved latest news.")
         Catch ex As Exception
             ' Any failure, including a download or load error, ends here with only a message box.
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, ex.Source)
         End Try
     End Sub
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
-        WriteLog(Time() & " - Exited News Dialog.")
+        WriteLog(Time & " - Exited News Dialog.")
         Me.Close()
     End Sub
 

@@ -6,7 +6,7 @@ Public Class frmOptions
     ''' </summary>
     Private Sub frmOptions_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Write to the log
-        WriteLog(Time() & " - Restored podHack settings from system registry.")
+        WriteLog(Time & " - Restored podHack settings from system registry.")
         ' See if the checkbox for updating and iPod detection are checked
         If GetSetting("podHack", "Options", "CheckForUpdatesOnStartup", "0") = 1 Then
             chkCheckUpdate.Checked = True
@@ -26,7 +26,7 @@ Public Class frmOptions
         Status.Text = "Status: Settings Loaded Successfully!"
     End Sub
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
-        WriteLog(Time() & " - Exited Options Dialog.")
+        WriteLog(Time & " - Exited Options Dialog.")
         Me.Close()
     End Sub
    ''' <summary>
@@ -66,24 +66,24 @@ Public Class frmOptions
     Private Sub btnApply_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnApply.Click
         If chkInfo.Checked = True Then
             SaveSetting("podHack", "Options", "LoadInfoOnStartup", "1")
-            WriteLog(Time() & " - Enabled getting iPod information on start-up.")
+            WriteLog(Time & " - Enabled getting iPod information on start-up.")
         Else
             SaveSetting("podHack", "Options", "LoadInfoOnStartup", "0")
-            WriteLog(Time() & " - Disabled getting iPod information on start-up.")
+            WriteLog(Time & " - Disabled getting iPod information on start-up.")
         End If
         If chkCheck.Checked = True Then
             SaveSetting("podHack", "Options", "CheckForIpodOnStartup", "1")
-            WriteLog(Time() & " - Enabled detecting iPod on start-up.")
+            WriteLog(Time & " - Enabled detecting iPod on start-up.")
         Else
             SaveSetting("podHack", "Options", "CheckForIpodOnStartup", "0")
-            WriteLog(Time() & " - Disabled detecting iPod on start-up.")
+            WriteLog(Time & " - Disabled detecting iPod on start-up.")
         End If
         If chkCheckUpdate.Checked = True Then
             SaveSetting("podHack", "Options", "CheckForUpdatesOnStartup", "1")
-            WriteLog(Time() & " - Enabled checking for updates on start-up.")
+            WriteLog(Time & " - Enabled checking for updates on start-up.")
         Else
             SaveSetting("podHack", "Options", "CheckForUpdatesOnStartup", "0")
-            WriteLog(Time() & " - Disabled checking for updates on start-up.")
+            WriteLog(Time & " - Disabled checking for updates on start-up.")
         End If
         ' Stays disabled until a checkbox changes again.
         btnApply.Enabled = False

@@ -1,0 +1,18 @@
+Imports System.IO
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+Public Class StartTests
+    <Fact>
+    Public Sub StartLogsAndShowsVersionWithNoIpod()
+        SaveSetting("podHack", "Options", "CheckForIpodOnStartup", "0")
+        SaveSetting("podHack", "Options", "CheckForUpdatesOnStartup", "0")
+        File.Delete(Application.StartupPath & "\Logs\Log.txt")
+        Using Main As New Form1()
+            Main.Show()
+            Assert.Contains("Started podHack v2", File.ReadAllText(Application.StartupPath & "\Logs\Log.txt"))
+            Assert.Equal("Version 20", Main.Status.Panels(5).Text)
+            Assert.Equal("No iPod Found!", Main.Status.Panels(0).Text)
+        End Using
+    End Sub
+End Class
