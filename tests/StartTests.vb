@@ -1,5 +1,3 @@
-Imports System.IO
-
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 Public Class StartTests
@@ -7,10 +5,10 @@ Public Class StartTests
     Public Sub StartLogsAndShowsVersionWithNoIpod()
         SaveSetting("podHack", "Options", "CheckForIpodOnStartup", "0")
         SaveSetting("podHack", "Options", "CheckForUpdatesOnStartup", "0")
-        File.Delete(Application.StartupPath & "\Logs\Log.txt")
+        NewLog()
         Using Main As New Form1()
             Main.Show()
-            Assert.Contains("Started podHack v2", File.ReadAllText(Application.StartupPath & "\Logs\Log.txt"))
+            Assert.Contains("Started podHack v2", LogText())
             Assert.Equal("Version 20", Main.Status.Panels(5).Text)
             Assert.Equal("No iPod Found!", Main.Status.Panels(0).Text)
         End Using
