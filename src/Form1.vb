@@ -504,10 +504,10 @@ Public Class Form1
                 lbMulti.Items.Clear()
                 Dim DriveArray As String() = Directory.GetLogicalDrives
                 For Each OneDrive In DriveArray
-                    ' GetLogicalDrives returns roots that end in a backslash, such as "E:\". This
-                    ' test therefore checks "E:\\iPod_Control\Device\SysInfo", and only drives
+                    ' GetLogicalDrives returns roots that end in a separator, such as "E:\". This
+                    ' test therefore checks "E:\iPod_Control\Device\SysInfo", and only drives
                     ' holding a SysInfo file count as a player.
-                    If File.Exists(OneDrive & "\iPod_Control\Device\SysInfo") Then
+                    If File.Exists(OneDrive & "iPod_Control\Device\SysInfo") Then
                         If Multi() Then
                             MsgBox("There is more than one iPod connected. Please remove one and try again.", MsgBoxStyle.OKOnly + MsgBoxStyle.Exclamation, "Multiple iPods")
                             WriteLog(Time & " - More than one iPod connected.")
@@ -565,7 +565,7 @@ Public Class Form1
             lbMulti.Items.Clear()
             Dim DriveArray As String() = Directory.GetLogicalDrives
             For Each OneDrive In DriveArray
-                If File.Exists(OneDrive & "\iPod_Control\Device\SysInfo") Then
+                If File.Exists(OneDrive & "iPod_Control\Device\SysInfo") Then
                     If Multi() Then
                         MsgBox("There is more than one iPod connected. Please remove one and try again.", MsgBoxStyle.OKOnly + MsgBoxStyle.Exclamation, "Multiple iPods")
                         WriteLog(Time & " - More than one iPod connected.")
@@ -830,7 +830,7 @@ Public Class Form1
     Private Sub btnReload_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReload.Click
         If iPodConnected() = True Then
             rtbInformation.Text = ""
-            rtbInformation.LoadFile(txtLocation.Text & "iPod_Control\Device\SysInfo", RichTextBoxStreamType.UnicodePlainText)
+            rtbInformation.LoadFile(txtLocation.Text & "iPod_Control\Device\SysInfo", RichTextBoxStreamType.PlainText)
             lstLog.Items.Add(Time & " - Reloaded iPod Information.")
             WriteLog(Time & " - Reloaded/Retrieved iPod information.")
         Else

@@ -19,7 +19,9 @@ Public Class DialogTests
                 End Sub)
             Main.mnuHelpOptions.PerformClick()
         End Using
-        SaveSetting("podHack", "Options", "CheckForIpodOnStartup", "0")
+        For Each Name As String In {"CheckForUpdatesOnStartup", "CheckForIpodOnStartup", "LoadInfoOnStartup"}
+            SaveSetting("podHack", "Options", Name, "0")
+        Next
         Assert.Equal("True,False,True", Shown)
         Assert.Equal("1,True", AfterTick)
         Assert.False(AfterApply)
