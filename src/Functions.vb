@@ -11,7 +11,11 @@ Module Functions
     'Information
     Public Voltage, Cache, CPU, Sleep
     Public Check = 0
-    Public Time As DateTime = Now
+    Public ReadOnly Property Time() As DateTime
+        Get
+            Return Now
+        End Get
+    End Property
     Public Function WriteLog(ByVal Message)
         Try
             Dim objWriter As New System.IO.StreamWriter(Application.StartupPath & "\Logs\Log.txt", True)
