@@ -25,7 +25,7 @@ Module Functions
             MsgBox(Except.Message, MsgBoxStyle.Information, Except.Source)
         End Try
     End Function
-    Private Declare Function GetDiskFreeSpaceEx Lib "kernel32" Alias "GetDiskFreeSpaceExA" (ByVal lpDirectoryName As String, ByRef lpFreeBytesAvailableToCaller As Long, ByRef lpTotalNumberOfBytes As Long, ByRef lpTotalNumberOfFreeBytes As Long) As Long
+    Private Declare Function GetDiskFreeSpaceEx Lib "kernel32" Alias "GetDiskFreeSpaceExA" (ByVal lpDirectoryName As String, ByRef lpFreeBytesAvailableToCaller As Long, ByRef lpTotalNumberOfBytes As Long, ByRef lpTotalNumberOfFreeBytes As Long) As Integer
     Public Function GetFreeSpace(ByVal Drive As String) As Long
         ' inputs:  drive, such as "c" or "C" or "c:".  ie, the drive Letter
         ' outputs: drive's free space, in megabytes

@@ -6,7 +6,7 @@
 #include <stdint.h>
 #include <sys/statvfs.h>
 
-int64_t GetDiskFreeSpaceExA(const char *directory, int64_t *freeToCaller, int64_t *totalBytes, int64_t *totalFreeBytes)
+int GetDiskFreeSpaceExA(const char *directory, int64_t *freeToCaller, int64_t *totalBytes, int64_t *totalFreeBytes)
 {
     struct statvfs disk;
 
