@@ -3,8 +3,8 @@ Imports System.IO
 Public Class frmNews
 
     Sub GetNews()
+        Dim wcNews As New WebClient
         Try
-            Dim wcNews As New WebClient
             ' A news.dat left in the working directory is shown and deleted instead of
             ' downloading, so the next click fetches fresh news.
             If File.Exists("news.dat") Then
@@ -31,6 +31,8 @@ Public Class frmNews
         Catch ex As Exception
             ' Any failure, including a download or load error, ends here with only a message box.
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, ex.Source)
+        Finally
+            wcNews.Dispose()
         End Try
     End Sub
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
