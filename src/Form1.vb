@@ -115,7 +115,7 @@ Public Class Form1
                 Result = MsgBox("The file 'Help.dat' doesn't exist. Would you like to download the latest?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Get Latest?")
                 If Result = 6 Then
                     If IsConnectionAvailable() Then
-                        HelpDownload.DownloadFile("http://updates.example/ipod/Help.dat", "Help.dat")
+                        HelpDownload.DownloadFile("http://updates.example/ipod/Help.dat", Application.StartupPath & "\Help.dat")
                         WriteLog(Time & " - Downloaded help file from podHack server.")
                         Shell("notepad """ & Application.StartupPath & "\Help.dat""", AppWinStyle.MaximizedFocus, False, -1)
                     Else
