@@ -810,10 +810,13 @@ Public Class Form1
             Else
                 ' The StreamWriter truncates SysInfo as soon as it opens, before the text is
                 ' written.
-                S = New StreamWriter(txtLocation.Text & "iPod_Control\Device\SysInfo")
                 Try
-                    S.Write(rtbInformation.Text)
-                    S.Close()
+                    S = New StreamWriter(txtLocation.Text & "iPod_Control\Device\SysInfo")
+                    Try
+                        S.Write(rtbInformation.Text)
+                    Finally
+                        S.Close()
+                    End Try
                     lstLog.Items.Add(Time & " - Saved SysInfo to iPod.")
                     WriteLog(Time & " - Saved changed settings to iPod.")
                 Catch ex As Exception
