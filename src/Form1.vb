@@ -32,9 +32,9 @@ Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Returns True only when the downloaded version text sorts after the stored "Version" setting.
-    ''' With no connection no Return runs, so the Function yields its default, False, and nothing is
-    ''' downloaded.
+    ''' Returns True only when the downloaded version number is higher than the stored "Version"
+    ''' setting. With no connection no Return runs, so the Function yields its default, False, and
+    ''' nothing is downloaded; a failed download shows its message and also yields False.
     ''' </summary>
     Public Function CheckUpdate() As Boolean
         If IsConnectionAvailable() Then
@@ -42,21 +42,26 @@ Public Class Form1
             ' ver.dat and ver_info.dat are relative paths, so they land in the current working
             ' directory. The LoadFile below reads ver.dat from that same relative path, so both
             ' must stay in step.
-            NewVer.DownloadFile("http://updates.example/ipod/ver.txt", "ver.dat")
-            WriteLog(Time & " - Downloaded latest version number from podHack server.")
-            lstLog.Items.Add("Retrieved Latest Version")
-            NewVer.DownloadFile("http://updates.example/ipod/ver_info.txt", "ver_info.dat")
-            WriteLog(Time & " - Downloaded latest version information from podHack server.")
-            lstLog.Items.Add("Retrieved Latest Version Information")
-            txtLatest.LoadFile("ver.dat", RichTextBoxStreamType.PlainText)
-            ' GetSetting and txtLatest.Text are both strings, so this is a string comparison,
-            ' character by character, not a numeric one. For example "2.1" < "2.2" is True, and an
-            ' empty stored version is less than any non-empty download.
-            If GetSetting("podHack", "Options", "Version", "") < txtLatest.Text Then
-                Return True
-            Else
-                Return False
-            End If
+            Try
+                NewVer.DownloadFile("http://updates.example/ipod/ver.txt", "ver.dat")
+                WriteLog(Time & " - Downloaded latest version number from podHack server.")
+                lstLog.Items.Add("Retrieved Latest Version")
+                NewVer.DownloadFile("http://updates.example/ipod/ver_info.txt", "ver_info.dat")
+                WriteLog(Time & " - Downloaded latest version information from podHack server.")
+                lstLog.Items.Add("Retrieved Latest Version Information")
+                txtLatest.LoadFile("ver.dat", RichTextBoxStreamType.PlainText)
+                ' Val compares the two version strings as numbers, so "20" < "100" is True and a
+                ' trailing newline is ignored. An empty stored version counts as 0.
+                If Val(GetSetting("podHack", "Options", "Version", "")) < Val(txtLatest.Text) Then
+                    Return True
+                Else
+                    Return False
+                End If
+            Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.OKOnly + MsgBoxStyle.Exclamation, ex.Source)
+            Finally
+                NewVer.Dispose()
+            End Try
         End If
     End Function
 

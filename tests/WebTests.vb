@@ -72,6 +72,34 @@ Public Class WebTests
     End Sub
 
     <Fact>
+    Public Sub UpdateChecksWithTheVersionFileMissingShowTheErrorInsteadOfCrashing()
+        Dim Served As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "www")
+        Dim Missing As String() = {Served & "/downloads.example/ipod/ver.txt", Served & "/updates.example/ipod/ver.txt"}
+        For Each Name As String In Missing
+            File.Move(Name, Name & ".off")
+        Next
+        Try
+            Using Main As New Form1()
+                Main.Show()
+                Answer("OK")
+                Assert.False(Main.CheckUpdate())
+                Assert.NotNull(Caption)
+                UpdateB.Show()
+                Dim Logged As Integer = UpdateB.lstLog.Items.Count
+                Answer("OK")
+                UpdateB.btnUpdate.PerformClick()
+                Assert.NotNull(Caption)
+                Assert.Equal(Logged, UpdateB.lstLog.Items.Count)
+                UpdateB.Hide()
+            End Using
+        Finally
+            For Each Name As String In Missing
+                File.Move(Name & ".off", Name)
+            Next
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub LocalHelpOpensHelpFileInNotepad()
         ' A notepad of the test's own, first on PATH, notes the path it is given.
         Dim Recorder As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
