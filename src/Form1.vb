@@ -692,7 +692,7 @@ Public Class Form1
         ExitApp()
     End Sub
 
-    Private Sub MenuItem8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCtxExit.Click
+    Private Sub mnuCtxExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCtxExit.Click
         ExitApp()
     End Sub
 
@@ -801,7 +801,7 @@ Public Class Form1
         Me.Hide()
     End Sub
 
-    Private Sub MenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCtxShow.Click
+    Private Sub mnuCtxShow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCtxShow.Click
         ShowHack()
     End Sub
 
@@ -859,11 +859,11 @@ Public Class Form1
         ShowAbout()
     End Sub
 
-    Private Sub MenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCtxNews.Click
+    Private Sub mnuCtxNews_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCtxNews.Click
         ShowNews()
     End Sub
 
-    Private Sub MenuItem5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCtxAbout.Click
+    Private Sub mnuCtxAbout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCtxAbout.Click
         ShowAbout()
     End Sub
 
@@ -871,7 +871,7 @@ Public Class Form1
         ShowUpdates()
     End Sub
 
-    Private Sub MenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCtxUpdate.Click
+    Private Sub mnuCtxUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCtxUpdate.Click
         ShowUpdates()
     End Sub
 

@@ -10,7 +10,7 @@ Public Class frmAbout
         lblAuthor2.Text = Application.CompanyName
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
+    Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
         ' Only the Close button writes this entry; closing the window any other way skips it.
         WriteLog(Time & " - Exited About Dialog.")
         Close()
