@@ -13,7 +13,7 @@ Partial Class frmUpdate
     Friend WithEvents btnUpdate As System.Windows.Forms.Button
     Friend WithEvents btnClose As System.Windows.Forms.Button
     Friend WithEvents lblLog As System.Windows.Forms.Label
-    Friend WithEvents lglCurrentInfo As System.Windows.Forms.Label
+    Friend WithEvents lblCurrentInfo As System.Windows.Forms.Label
     Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
     Friend WithEvents lstLog As System.Windows.Forms.ListView
     Friend WithEvents chItem As System.Windows.Forms.ColumnHeader
@@ -37,7 +37,7 @@ Partial Class frmUpdate
         Me.lblCurrent = New System.Windows.Forms.Label()
         Me.lblLatestVersion = New System.Windows.Forms.Label()
         Me.lblLatest = New System.Windows.Forms.Label()
-        Me.lglCurrentInfo = New System.Windows.Forms.Label()
+        Me.lblCurrentInfo = New System.Windows.Forms.Label()
         Me.lblLatestInfo = New System.Windows.Forms.Label()
         Me.rtbLatest = New System.Windows.Forms.RichTextBox()
         Me.lblLog = New System.Windows.Forms.Label()
@@ -80,13 +80,13 @@ Partial Class frmUpdate
         Me.lblLatest.Size = New System.Drawing.Size(80, 16)
         Me.lblLatest.TabIndex = 3
         '
-        'lglCurrentInfo
+        'lblCurrentInfo
         '
-        Me.lglCurrentInfo.Location = New System.Drawing.Point(192, 8)
-        Me.lglCurrentInfo.Name = "lglCurrentInfo"
-        Me.lglCurrentInfo.Size = New System.Drawing.Size(176, 40)
-        Me.lglCurrentInfo.TabIndex = 4
-        Me.lglCurrentInfo.Text = "Click Check to compare your version with the latest."
+        Me.lblCurrentInfo.Location = New System.Drawing.Point(192, 8)
+        Me.lblCurrentInfo.Name = "lblCurrentInfo"
+        Me.lblCurrentInfo.Size = New System.Drawing.Size(176, 40)
+        Me.lblCurrentInfo.TabIndex = 4
+        Me.lblCurrentInfo.Text = "Click Check to compare your version with the latest."
         '
         'lblLatestInfo
         '
@@ -170,7 +170,7 @@ Partial Class frmUpdate
         Me.Controls.Add(Me.lblLog)
         Me.Controls.Add(Me.rtbLatest)
         Me.Controls.Add(Me.lblLatestInfo)
-        Me.Controls.Add(Me.lglCurrentInfo)
+        Me.Controls.Add(Me.lblCurrentInfo)
         Me.Controls.Add(Me.lblLatest)
         Me.Controls.Add(Me.lblLatestVersion)
         Me.Controls.Add(Me.lblCurrent)
