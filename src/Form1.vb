@@ -118,7 +118,7 @@ Public Class Form1
                 Shell("notepad """ & Application.StartupPath & "\Help.dat""", AppWinStyle.MaximizedFocus, False, -1)
             Else
                 Result = MsgBox("The file 'Help.dat' doesn't exist. Would you like to download the latest?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Get Latest?")
-                If Result = 6 Then
+                If Result = MsgBoxResult.Yes Then
                     If IsConnectionAvailable() Then
                         HelpDownload.DownloadFile("http://updates.example/ipod/Help.dat", Application.StartupPath & "\Help.dat")
                         WriteLog(Time & " - Downloaded help file from podHack server.")
@@ -552,9 +552,8 @@ Public Class Form1
             End Try
         ElseIf txtLocation.Text <> "" Then
             Result = MsgBox("An iPod is already connected! Are you sure you want to continue?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Continue?")
-            ' 6 is MsgBoxResult.Yes. Any other answer keeps the current drive and skips the
-            ' rescan.
-            If Result = 6 Then
+            ' Any answer but Yes keeps the current drive and skips the rescan.
+            If Result = MsgBoxResult.Yes Then
                 Detect_iPod2()
             End If
         End If
@@ -644,7 +643,7 @@ Public Class Form1
 
     Public Sub ClearLog()
         Result = MsgBox("Are you sure you want to clear the log?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Clear Log?")
-        If Result = 6 Then
+        If Result = MsgBoxResult.Yes Then
             lstLog.Items.Clear()
             WriteLog(Time & " - Cleared the podHack log.")
         End If
@@ -652,7 +651,7 @@ Public Class Form1
 
     Public Sub ExitApp()
         Result = MsgBox("Are you sure you want to exit podHack?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Exit?")
-        If Result = 6 Then
+        If Result = MsgBoxResult.Yes Then
             WriteLog(Time & " - Exited podHack v2.")
             ' The tray icon is disposed before exiting so that it does not linger in the
             ' notification area after the process ends.

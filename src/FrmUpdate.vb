@@ -31,7 +31,7 @@ Public Class frmUpdate
                         webClient.DownloadFile("http://downloads.example/ipod/downloads/iPodHacker" & txtLatest.Text & ".rar", localFile)
                         lstLog.Items.Add("Downloading Latest Version...")
                         lstLog.Items.Add("Download Complete")
-                        MsgBox(Time & " - Updated application downloaded to: " & Application.StartupPath & "\", 64, "Location")
+                        MsgBox(Time & " - Updated application downloaded to: " & Application.StartupPath & "\", MsgBoxStyle.Information, "Location")
                         WriteLog(Time & " - Updated application downloaded to: " & Application.StartupPath & "\Location")
                     Else
                         lstLog.Items.Add("User Rejected Update")
