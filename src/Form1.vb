@@ -248,9 +248,9 @@ Public Class Form1
 
     Public Sub CreateSleep()
         Try
-            Dim A As New StreamWriter(txtLocation.Text & "iPod_Control\Device\_short_deepsleep")
-            A.Write("")
-            A.Close()
+            Dim SleepCreate As New StreamWriter(txtLocation.Text & "iPod_Control\Device\_short_deepsleep")
+            SleepCreate.Write("")
+            SleepCreate.Close()
             ChkStatus(3)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.OKOnly + MsgBoxStyle.Exclamation, ex.Source)
@@ -267,9 +267,9 @@ Public Class Form1
 
     Public Sub CreateCache()
         Try
-            Dim SpdCreate As New StreamWriter(txtLocation.Text & "iPod_Control\Device\_disable_cache")
-            SpdCreate.Write("")
-            SpdCreate.Close()
+            Dim CacheCreate As New StreamWriter(txtLocation.Text & "iPod_Control\Device\_disable_cache")
+            CacheCreate.Write("")
+            CacheCreate.Close()
             ChkStatus(5)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.OKOnly + MsgBoxStyle.Exclamation, ex.Source)
@@ -434,34 +434,34 @@ Public Class Form1
     ''' three markers give "3 Of 4 Hacks Applied".
     ''' </summary>
     Public Sub CheckForHacks()
-        Dim A
-        A = 0
+        Dim Applied
+        Applied = 0
         If SleepExists() Then
             chkSleep.Checked = True
-            A = A + 1
+            Applied = Applied + 1
         Else
             chkSleep.Checked = False
         End If
         If CPUExists() Then
             chkSpeed.Checked = True
-            A = A + 1
+            Applied = Applied + 1
         Else
             chkSpeed.Checked = False
         End If
         If CacheExists() Then
             chkCache.Checked = True
-            A = A + 1
+            Applied = Applied + 1
         Else
             chkCache.Checked = False
         End If
         If VoltageExists() Then
             chkVoltage.Checked = True
-            A = A + 1
+            Applied = Applied + 1
         Else
             chkVoltage.Checked = False
         End If
         ' Panels(2) is stsHacksApplied, the third panel added to Status in the designer.
-        Status.Panels(2).Text = A & " Of 4 Hacks Applied"
+        Status.Panels(2).Text = Applied & " Of 4 Hacks Applied"
         lstLog.Items.Add(Time & " - Detected iPod Hacks")
         WriteLog(Time & " - Detected/Checked for iPod Hacks.")
     End Sub
@@ -471,29 +471,29 @@ Public Class Form1
     ''' It runs after applying, so the user's ticked choices that succeeded stay as they are.
     ''' </summary>
     Public Sub Count()
-        Dim A
-        A = 0
+        Dim Applied
+        Applied = 0
         If SleepExists() Then
-            A = A + 1
+            Applied = Applied + 1
         Else
             chkSleep.Checked = False
         End If
         If CPUExists() Then
-            A = A + 1
+            Applied = Applied + 1
         Else
             chkSpeed.Checked = False
         End If
         If CacheExists() Then
-            A = A + 1
+            Applied = Applied + 1
         Else
             chkCache.Checked = False
         End If
         If VoltageExists() Then
-            A = A + 1
+            Applied = Applied + 1
         Else
             chkVoltage.Checked = False
         End If
-        Status.Panels(2).Text = A & " Of 4 Hacks Applied"
+        Status.Panels(2).Text = Applied & " Of 4 Hacks Applied"
         WriteLog(Time & " - Counted iPod Hacks.")
     End Sub
 
@@ -805,7 +805,7 @@ Public Class Form1
     End Sub
 
     Private Sub btnSaveInfo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveInfo.Click
-        Dim S As StreamWriter
+        Dim InfoWriter As StreamWriter
         If iPodConnected() = True Then
             ' Refuses to save an empty editor, because saving would overwrite SysInfo with
             ' nothing.
@@ -815,11 +815,11 @@ Public Class Form1
                 ' The StreamWriter truncates SysInfo as soon as it opens, before the text is
                 ' written.
                 Try
-                    S = New StreamWriter(txtLocation.Text & "iPod_Control\Device\SysInfo")
+                    InfoWriter = New StreamWriter(txtLocation.Text & "iPod_Control\Device\SysInfo")
                     Try
-                        S.Write(rtbInformation.Text)
+                        InfoWriter.Write(rtbInformation.Text)
                     Finally
-                        S.Close()
+                        InfoWriter.Close()
                     End Try
                     lstLog.Items.Add(Time & " - Saved SysInfo to iPod.")
                     WriteLog(Time & " - Saved changed settings to iPod.")
