@@ -236,10 +236,9 @@ Public Class Form1
 
     Public Sub DeleteVoltage()
         Try
-            Dim VtgDel As String = txtLocation.Text & "iPod_Control\Device\_show_voltage"
             ' File.Delete does not throw when the file is already absent. Turning off a hack that
             ' was never applied therefore still logs success.
-            File.Delete(VtgDel)
+            File.Delete(txtLocation.Text & "iPod_Control\Device\_show_voltage")
             ChkStatus(2)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.OKOnly + MsgBoxStyle.Exclamation, ex.Source)
@@ -258,10 +257,9 @@ Public Class Form1
     End Sub
 
     Public Sub DeleteSleep()
-        Dim A As String = txtLocation.Text & "iPod_Control\Device\_short_deepsleep"
         ' This method has no Try of its own, so a failure propagates to the caller. Inside DoHacks
         ' that Catch ends the run, and the cache and speed steps after it are skipped.
-        File.Delete(A)
+        File.Delete(txtLocation.Text & "iPod_Control\Device\_short_deepsleep")
         ChkStatus(4)
     End Sub
 
@@ -278,8 +276,7 @@ Public Class Form1
 
     Public Sub DeleteCache()
         Try
-            Dim SpdDel As String = txtLocation.Text & "iPod_Control\Device\_disable_cache"
-            File.Delete(SpdDel)
+            File.Delete(txtLocation.Text & "iPod_Control\Device\_disable_cache")
             ChkStatus(6)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.OKOnly + MsgBoxStyle.Exclamation, ex.Source)
@@ -299,8 +296,7 @@ Public Class Form1
 
     Public Sub DeleteSpeed()
         Try
-            Dim SpdDel As String = txtLocation.Text & "iPod_Control\Device\_show_speed"
-            File.Delete(SpdDel)
+            File.Delete(txtLocation.Text & "iPod_Control\Device\_show_speed")
             ChkStatus(8)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.OKOnly + MsgBoxStyle.Exclamation, ex.Source)
@@ -316,12 +312,10 @@ Public Class Form1
         Voltage = txtLocation.Text & "iPod_Control\Device\_show_voltage"
         Cache = txtLocation.Text & "iPod_Control\Device\_disable_cache"
         Sleep = txtLocation.Text & "iPod_Control\Device\_short_deepsleep"
-        Dim DiPodConCheck As Object
         ' Nothing is written unless the player's Device folder still exists. iPodConnected() only
         ' checks that a location was once detected.
-        DiPodConCheck = txtLocation.Text & "iPod_Control\Device\"
         Try
-            If Not Directory.Exists(DiPodConCheck) Then
+            If Not Directory.Exists(txtLocation.Text & "iPod_Control\Device\") Then
                 MsgBox("Your iPod has been disconnected or isn't function properly. Please re-connect and try again.", MsgBoxStyle.OKOnly + MsgBoxStyle.Information, "Not Working.")
                 Exit Sub
             Else
