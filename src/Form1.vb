@@ -625,10 +625,10 @@ Public Class Form1
         Try
             ' The helper's value is divided by 1024 and labelled GB. A result of 40960 shows as
             ' "40.00 GB", and the format adds thousands separators with two decimals.
-            Status2.Panels(0).Text = "Total Space: " & Format(CDbl(GetTotalSpace(txtLocation.Text)) / (1024), "###,###,##0.00") & " GB"
-            Status2.Panels(1).Text = "Free Space: " & Format(GetFreeSpace(txtLocation.Text) / (1024), "###,###,##0.00") & " GB"
-            lstLog.Items.Add(Time & " - Total Space: " & Format(CDbl(GetTotalSpace(txtLocation.Text)) / (1024), "###,###,##0.00") & " GB")
-            lstLog.Items.Add(Time & " - Free Space: " & Format(GetFreeSpace(txtLocation.Text) / (1024), "###,###,##0.00") & " GB")
+            Status2.Panels(0).Text = "Total Space: " & Format(GetTotalSpace(txtLocation.Text) / 1024, "###,###,##0.00") & " GB"
+            Status2.Panels(1).Text = "Free Space: " & Format(GetFreeSpace(txtLocation.Text) / 1024, "###,###,##0.00") & " GB"
+            lstLog.Items.Add(Time & " - Total Space: " & Format(GetTotalSpace(txtLocation.Text) / 1024, "###,###,##0.00") & " GB")
+            lstLog.Items.Add(Time & " - Free Space: " & Format(GetFreeSpace(txtLocation.Text) / 1024, "###,###,##0.00") & " GB")
             WriteLog(Time & " - Got HDD Space details from iPod located at: " & txtLocation.Text)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.OKOnly + MsgBoxStyle.Information, ex.Source)

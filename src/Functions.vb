@@ -41,7 +41,7 @@ Module Functions
             Throw New Exception("Invalid or unreadable drive")
         End If
     End Function
-    Public Function GetTotalSpace(ByVal Drive As String) As String
+    Public Function GetTotalSpace(ByVal Drive As String) As Long
         ' inputs:  drive, such as "c" or "C" or "c:".  ie, the drive Letter
         ' outputs: drive's total space, in megabytes
         Dim ret As Long
@@ -50,7 +50,7 @@ Module Functions
         ret = GetDiskFreeSpaceEx(Drive, lBytesFree, lTotalBytes, lTotalFreeBytes)
         If ret > 0 Then
             ' success
-            Return CStr(BytesToMegabytes(lTotalBytes))
+            Return BytesToMegabytes(lTotalBytes)
         Else
             ' error
             Throw New Exception("Invalid or unreadable drive")
