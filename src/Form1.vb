@@ -416,10 +416,10 @@ Public Class Form1
 
     Public Sub CheckIfConnected()
         If iPodConnected() = True Then
-            ' Panels(4) is stsConnected, and an "X" marks a detected player.
-            Status.Panels(4).Text = "X"
+            ' An "X" marks a detected player.
+            stsConnected.Text = "X"
         Else
-            Status.Panels(4).Text = ""
+            stsConnected.Text = ""
         End If
     End Sub
 
@@ -454,8 +454,7 @@ Public Class Form1
         Else
             chkVoltage.Checked = False
         End If
-        ' Panels(2) is stsHacksApplied, the third panel added to Status in the designer.
-        Status.Panels(2).Text = Applied & " Of 4 Hacks Applied"
+        stsHacksApplied.Text = Applied & " Of 4 Hacks Applied"
         lstLog.Items.Add(Time & " - Detected iPod Hacks")
         WriteLog(Time & " - Detected/Checked for iPod Hacks.")
     End Sub
@@ -487,7 +486,7 @@ Public Class Form1
         Else
             chkVoltage.Checked = False
         End If
-        Status.Panels(2).Text = Applied & " Of 4 Hacks Applied"
+        stsHacksApplied.Text = Applied & " Of 4 Hacks Applied"
         WriteLog(Time & " - Counted iPod Hacks.")
     End Sub
 
@@ -522,7 +521,7 @@ Public Class Form1
                             ' example "E:\iPod_Control\Device\_show_speed", so it must never be
                             ' stored without that backslash.
                             txtLocation.Text = OneDrive
-                            Status.Panels(0).Text = "iPod Found At: " & OneDrive
+                            stsLocation.Text = "iPod Found At: " & OneDrive
                             WriteLog(Time & " - Found iPod at: " & OneDrive)
                             If LoadInfo() = True Then
                                 GetPodInfo()
@@ -534,11 +533,11 @@ Public Class Form1
                     End If
                 Next OneDrive
                 If lbMulti.Items.Count = 0 Then
-                    Status.Panels(0).Text = "No iPod Found"
-                    Status.Panels(1).Text = "No iPod Found"
-                    Status.Panels(2).Text = "No iPod Found"
-                    Status2.Panels(0).Text = "No iPod Found"
-                    Status2.Panels(1).Text = "No iPod Found"
+                    stsLocation.Text = "No iPod Found"
+                    stsSongs.Text = "No iPod Found"
+                    stsHacksApplied.Text = "No iPod Found"
+                    stsTotal.Text = "No iPod Found"
+                    stsFree.Text = "No iPod Found"
                     lstLog.Items.Add(Time & " - No iPod Connected!")
                 End If
             Catch ex As Exception
@@ -572,7 +571,7 @@ Public Class Form1
                     Else
                         lbMulti.Items.Add(OneDrive)
                         txtLocation.Text = OneDrive
-                        Status.Panels(0).Text = "iPod Found At: " & OneDrive
+                        stsLocation.Text = "iPod Found At: " & OneDrive
                         WriteLog(Time & " - Found iPod at: " & OneDrive)
                         If LoadInfo() = True Then
                             GetPodInfo()
@@ -584,11 +583,11 @@ Public Class Form1
                 End If
             Next OneDrive
             If lbMulti.Items.Count = 0 Then
-                Status.Panels(0).Text = "No iPod Found"
-                Status.Panels(1).Text = "No iPod Found"
-                Status.Panels(2).Text = "No iPod Found"
-                Status2.Panels(0).Text = "No iPod Found"
-                Status2.Panels(1).Text = "No iPod Found"
+                stsLocation.Text = "No iPod Found"
+                stsSongs.Text = "No iPod Found"
+                stsHacksApplied.Text = "No iPod Found"
+                stsTotal.Text = "No iPod Found"
+                stsFree.Text = "No iPod Found"
                 lstLog.Items.Add(Time & " - No iPod Connected!")
                 WriteLog(Time & " - No iPod Found.")
             End If
@@ -625,8 +624,8 @@ Public Class Form1
         Try
             ' The helper's value is divided by 1024 and labelled GB. A result of 40960 shows as
             ' "40.00 GB", and the format adds thousands separators with two decimals.
-            Status2.Panels(0).Text = "Total Space: " & Format(GetTotalSpace(txtLocation.Text) / 1024, "###,###,##0.00") & " GB"
-            Status2.Panels(1).Text = "Free Space: " & Format(GetFreeSpace(txtLocation.Text) / 1024, "###,###,##0.00") & " GB"
+            stsTotal.Text = "Total Space: " & Format(GetTotalSpace(txtLocation.Text) / 1024, "###,###,##0.00") & " GB"
+            stsFree.Text = "Free Space: " & Format(GetFreeSpace(txtLocation.Text) / 1024, "###,###,##0.00") & " GB"
             lstLog.Items.Add(Time & " - Total Space: " & Format(GetTotalSpace(txtLocation.Text) / 1024, "###,###,##0.00") & " GB")
             lstLog.Items.Add(Time & " - Free Space: " & Format(GetFreeSpace(txtLocation.Text) / 1024, "###,###,##0.00") & " GB")
             WriteLog(Time & " - Got HDD Space details from iPod located at: " & txtLocation.Text)
@@ -727,23 +726,23 @@ Public Class Form1
         If CheckForIpod() = True Then
             Detect_iPod()
         Else
-            Status.Panels(0).Text = "No iPod Found!"
-            Status.Panels(1).Text = "No iPod Found!"
-            Status.Panels(2).Text = "No iPod Found!"
-            Status2.Panels(0).Text = "No iPod Found!"
-            Status2.Panels(1).Text = "No iPod Found!"
+            stsLocation.Text = "No iPod Found!"
+            stsSongs.Text = "No iPod Found!"
+            stsHacksApplied.Text = "No iPod Found!"
+            stsTotal.Text = "No iPod Found!"
+            stsFree.Text = "No iPod Found!"
         End If
         ' The update check runs at startup only when CheckOnStart() allows it. Its result appears
-        ' only in the news panel, Status2.Panels(2).
+        ' only in the news panel, stsNews.
         If CheckOnStart() Then
             If CheckUpdate() Then
-                Status2.Panels(2).Text = "News: New Version Available!"
+                stsNews.Text = "News: New Version Available!"
             Else
-                Status2.Panels(2).Text = "News: No New Version Available!"
+                stsNews.Text = "News: No New Version Available!"
             End If
         End If
         ' Shows the stored "Version" setting, the same value CheckUpdate compares against.
-        Status.Panels(5).Text = "Version " & GetSetting("podHack", "Options", "Version", "")
+        stsVerInfo.Text = "Version " & GetSetting("podHack", "Options", "Version", "")
     End Sub
 
     ''' <summary>
